@@ -1,0 +1,85 @@
+Public Class Update
+
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+
+        Me.DialogResult = Windows.Forms.DialogResult.OK
+
+        Me.Close()
+    End Sub
+
+    Private Sub Update_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        ' Het GD is nu alleen een filenaam, het dient de hoedanigheid van globale variabele
+        Dim ProgVersion As Integer
+        Dim ProgMinor As Integer
+        Dim ProgBuild As Integer
+        Dim ProgVersTxt As String
+        Dim ProgMinorTxt As String
+        Dim ProgBuildTxt As String
+        Const GD As String = "GEMDATA.DAT"
+        Dim Q As Short
+        Dim NrRec As Short
+        ' Indices 1 to NrRec hold the records; index 0 is never filled.
+        Dim Edelstenen(1000) As String
+        Dim File As System.IO.FileInfo
+        Dim LastWrite As String
+        Dim DateOfRun As String
+        Dim DataVerzameling As String
+
+        NrRec = 1000
+
+        ' This open is outside the Try, so a missing file is not caught here.
+        FileOpen(1, GD, OpenMode.Input)
+
+        Try
+
+            For Q = 1 To NrRec
+                Edelstenen(Q) = LineInput(1)
+            Next Q
+
+            ' Beveiliging op faalknop D :-)
+            ' Als te veel records gelezen worden dan staan we in de exception
+            ' handler. We kunnen er dan zonder enige angst van uit gaan dat de bovengrens
+            ' ingestelt op 1000 correct is.
+        Catch Exc As Exception
+
+            ' Error 62 means the read at index Q hit end of file, so Q - 1 lines were stored; any
+            ' other error leaves NrRec at 1000.
+            If Err.Number = 62 Then NrRec = Q - 1
+            ' 62 = Input Past The End Of Rec In File.
+
+        End Try
+
+        ' Closing after the Try releases file number 1 whether reading stopped at 1000 lines or at
+        ' end of file.
+        FileClose(1)
+
+        File = My.Computer.FileSystem.GetFileInfo(GD)
+        LastWrite = File.LastWriteTime
+        ' Keeps only the text before the first space of the culture-formatted timestamp, that is,
+        ' the date part.
+        Q = LastWrite.IndexOf(" ")
+        DateOfRun = LastWrite.Substring(0, Q)
+
+
+        ProgVersion = My.Application.Info.Version.Major
+        ProgVersTxt = ProgVersion.ToString
+        ProgMinor = My.Application.Info.Version.Minor
+        ProgMinorTxt = ProgMinor.ToString
+        ProgBuild = My.Application.Info.Version.Build
+        ProgBuildTxt = ProgBuild.ToString
+
+
+        DataVerzameling = " U werkt op het ogenblik met:" & vbCrLf & vbCrLf
+        DataVerzameling = DataVerzameling & " GemSearch versie " & ProgVersTxt & "." & ProgMinorTxt & "." & ProgBuildTxt & vbCrLf
+        DataVerzameling = DataVerzameling & " Datafile met " & CStr(NrRec) & " edelstenen" & vbCrLf
+        DataVerzameling = DataVerzameling & " (created on: " & DateOfRun & ")"
+
+
+        TextBox1.Text = DataVerzameling
+    End Sub
+
+    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
+
+    End Sub
+End Class
