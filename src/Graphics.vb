@@ -98,6 +98,13 @@ Module Graphics
     End Sub
 
     ''' <summary>
+    ''' Sets Vierkant to the viewport with room for the axis labels that plaatje draws around it.
+    ''' </summary>
+    Sub viewport(ByVal links As Single, ByVal rechts As Single, ByVal boven As Single, ByVal onder As Single)
+        Vierkant = New RectangleF(links - 30, boven - 10, rechts - links + 60, onder - boven + 35)
+    End Sub
+
+    ''' <summary>
     ''' The parameters hide the module fields of the same name. Xend must differ from Xstart and
     ''' Ymin from Ymax, or the factors divide by zero. Example: Xstart 1.5 and Xend 2.0 give
     ''' scalefactor_x 700 and scaleconstant_x -800, so 1.5 maps to 250 and 2.0 to 600.

@@ -43,10 +43,10 @@ Public Class Update
             ' ingestelt op 1000 correct is.
         Catch Exc As Exception
 
-            ' Error 62 means the read at index Q hit end of file, so Q - 1 lines were stored; any
-            ' other error leaves NrRec at 1000.
-            If Err.Number = 62 Then NrRec = Q - 1
-            ' 62 = Input Past The End Of Rec In File.
+            ' End of file at index Q means Q - 1 lines were stored; any other error leaves NrRec
+            ' at 1000.
+            If TypeOf Exc Is System.IO.EndOfStreamException Then NrRec = Q - 1
+            ' Err.Number is 62 (Input Past End Of File) on .NET Framework, but 5 under Mono.
 
         End Try
 
