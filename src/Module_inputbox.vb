@@ -8,11 +8,15 @@ Module Module_inputbox
 
     Sub input_ri()
         inputbox_ri.ShowDialog()
+        ' Mono zet Form1 pas bij FormClosed weer aan, en het Dispose van de dialogen sluit ze niet.
+        Form1.Enabled = True
     End Sub
     Sub input_sg()
         inputbox_sg.ShowDialog()
+        Form1.Enabled = True
     End Sub
     Sub input_bif()
         inputbox_bif.ShowDialog()
+        Form1.Enabled = True
     End Sub
 End Module
