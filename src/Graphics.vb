@@ -128,6 +128,7 @@ Module Graphics
     Sub GraphicsOn(ByVal x As Object, ByVal y As Object)
         Form1.Visible = False     ' Tijdelijk Form 1 uit de lucht halen, want anders blijft flikkeren
         Form1.Visible = True
+        Application.DoEvents()   ' De herschildering van het aan- en uitzetten eerst afhandelen
 
         ' Drawing through CreateGraphics is not kept, and the next repaint of Form1 erases it.
         grafiek = Form1.CreateGraphics()
