@@ -131,6 +131,7 @@ Module Graphics
         Application.DoEvents()   ' De herschildering van het aan- en uitzetten eerst afhandelen
 
         ' Drawing through CreateGraphics is not kept, and the next repaint of Form1 erases it.
+        If grafiek IsNot Nothing Then grafiek.Dispose()   ' De vorige grafiek eerst vrijgeven
         grafiek = Form1.CreateGraphics()
         grafiek.FillRectangle(Brushes.White, Vierkant)  'Zorgt ervoor dat het scherm dat eerst tevoorschijn komt wit is.
         plaatje(x, y)
@@ -184,6 +185,8 @@ Module Graphics
 
         If graph_input_ri_high - graph_input_ri_low > 0.0001 Then grafiek.DrawLine(Pens.Red, scaleconstant_x + scalefactor_x * graph_input_ri_low, scaleconstant_y + scalefactor_y * graph_input_sg, scaleconstant_x + scalefactor_x * graph_input_ri_high, scaleconstant_y + scalefactor_y * graph_input_sg)
         grafiek.DrawString("*", font_large, Brushes.Red, scaleconstant_x + scalefactor_x * graph_input_ri - 6, scaleconstant_y + scalefactor_y * graph_input_sg - 8)
+        font_normal.Dispose()
+        font_large.Dispose()
 
     End Sub
 

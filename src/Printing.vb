@@ -58,6 +58,7 @@ Module Printing
                 m_intCurrentChar = 0
             End If
         End With
+        MyFont.Dispose()
     End Sub
     Sub dialoog()
         Form1.PrintDialog1.Document = Form1.PrintDocument1
