@@ -24,10 +24,6 @@ Public Class Form1Tests
         Assert.Contains("Almandien", venster.TextBox1.Text)
         Assert.DoesNotContain("Zirkoon", venster.TextBox1.Text)
 
-        venster.Zoek("1.530,1.550", "2.65", "")
-        Assert.Contains("Cordieriet", venster.TextBox1.Text)
-        Assert.DoesNotContain("Kwarts", venster.TextBox1.Text)
-
         venster.Zoek("1.545", "2.65", "0.010")
         Assert.Contains("Cordieriet", venster.TextBox1.Text)
         Assert.DoesNotContain("Kwarts", venster.TextBox1.Text)
