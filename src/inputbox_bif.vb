@@ -4,9 +4,7 @@ Public Class inputbox_bif
         ' Cleared first, so closing the dialog without OK leaves uitkomst empty.
         uitkomst = ""
         TextBox1.Clear()
-        Dim uit As String
-        uit = "Voer de birefringence in en druk op OK"
-        Label1.Text = uit
+        Label1.Text = "Voer de birefringence in en druk op OK"
         Me.Text = "Invoer van de BIF"
     End Sub
 

@@ -4,10 +4,7 @@ Public Class inputbox_sg
         ' Cleared first so a dialog closed without OK reports an empty result.
         uitkomst = ""
         TextBox1.Clear()
-        Dim message As String
-
-        message = "Voer de soortelijke massa in en druk op OK"
-        Label1.Text = message
+        Label1.Text = "Voer de soortelijke massa in en druk op OK"
         Me.Text = "Invoer van de SM"
     End Sub
 
