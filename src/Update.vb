@@ -13,9 +13,6 @@ Public Class Update
         Dim ProgVersion As Integer
         Dim ProgMinor As Integer
         Dim ProgBuild As Integer
-        Dim ProgVersTxt As String
-        Dim ProgMinorTxt As String
-        Dim ProgBuildTxt As String
         Const GD As String = "GEMDATA.DAT"
         Dim Q As Short
         Dim NrRec As Short
@@ -63,15 +60,12 @@ Public Class Update
 
 
         ProgVersion = My.Application.Info.Version.Major
-        ProgVersTxt = ProgVersion.ToString
         ProgMinor = My.Application.Info.Version.Minor
-        ProgMinorTxt = ProgMinor.ToString
         ProgBuild = My.Application.Info.Version.Build
-        ProgBuildTxt = ProgBuild.ToString
 
 
         DataVerzameling = " U werkt op het ogenblik met:" & vbCrLf & vbCrLf
-        DataVerzameling = DataVerzameling & " GemSearch versie " & ProgVersTxt & "." & ProgMinorTxt & "." & ProgBuildTxt & vbCrLf
+        DataVerzameling = DataVerzameling & " GemSearch versie " & ProgVersion & "." & ProgMinor & "." & ProgBuild & vbCrLf
         DataVerzameling = DataVerzameling & " Datafile met " & CStr(NrRec) & " edelstenen" & vbCrLf
         DataVerzameling = DataVerzameling & " (created on: " & DateOfRun & ")"
 
